@@ -149,7 +149,7 @@ namespace smartSchedule.ScheduleMethod
 		{
 			SqlCommand  myCommand = new SqlCommand("GetScheduleById", myConn);
 			myCommand.CommandType = CommandType.StoredProcedure;
-			myCommand.Parameters.Add(ScheduleId);
+			myCommand.Parameters.Add("@ScheduleId", (object)ScheduleId);
 
 			// An error while running the command is outside the try, so it reaches the caller
 			// instead of returning false.
