@@ -144,7 +144,7 @@ namespace ScheduleMethod.Tests
 		public void CopyConstructorCopiesAValidSourceAndClearsAnInvalidOne()
 		{
 			DateTime begin = new DateTime(2026, 3, 4, 9, 30, 0);
-			MySchedule valid = Make("Meeting", "Room 2", begin);
+			MySchedule valid = new MySchedule();
 			valid.SetSchedule(7, "Meeting", "Room 2", begin, begin, 1, 2, 3);
 			MySchedule copy = new MySchedule(ref valid);
 			Assert.Equal(7, copy.GetTaskId());
