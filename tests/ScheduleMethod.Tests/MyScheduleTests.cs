@@ -68,7 +68,7 @@ namespace ScheduleMethod.Tests
 		[Fact]
 		public void GetScheduleByIdFillsTheObjectOrReturnsFalse()
 		{
-			DateTime begin = new DateTime(2026, 3, 4, 9, 30, 0);
+			DateTime begin = new DateTime(2026, 3, 4, 21, 30, 0, 500);
 			Insert("Meeting", "Room 2", begin);
 			Insert("Report", "Quarter", begin);
 

@@ -173,10 +173,8 @@ namespace smartSchedule.ScheduleMethod
 					nTaskId			= int.Parse(myDataReader["TASK_ID"].ToString().Trim());
 					sTitle			= myDataReader["Title"].ToString().Trim();
 					sDetail			= myDataReader["Detail"].ToString().Trim();
-					// Dates go through their string form and DateTime.Parse, so the result depends
-					// on the current culture's date format.
-					dBeginTime		= System.DateTime.Parse(myDataReader["BeginTime"].ToString());
-					dNotifyTime		= System.DateTime.Parse(myDataReader["NotifyTime"].ToString());
+					dBeginTime		= (System.DateTime)myDataReader["BeginTime"];
+					dNotifyTime		= (System.DateTime)myDataReader["NotifyTime"];
 					nNeedNotify		= int.Parse(myDataReader["NeedNotify"].ToString().Trim());
 					nFinished		= int.Parse(myDataReader["Finished"].ToString().Trim());
 					nType			= int.Parse(myDataReader["Type"].ToString().Trim());
