@@ -8,8 +8,8 @@ Imports Xunit
 Public Class MasterDataSetTests
     Private Shared ReadOnly LastRun As Date = New Date(2026, 3, 4, 2, 30, 0)
 
-    Private Shared Function AddJob(ByVal ds As masterDataSet, ByVal code As String) As masterDataSet.ScheduleTimeRow
-        Return ds.ScheduleTime.AddScheduleTimeRow(code, "EXEC dbo.Backup", "Y", "N", "Y", "N", "Y", "N", "N",
+    Private Shared Function AddJob(ByVal ds As masterDataSet) As masterDataSet.ScheduleTimeRow
+        Return ds.ScheduleTime.AddScheduleTimeRow("JOB1", "EXEC dbo.Backup", "Y", "N", "Y", "N", "Y", "N", "N",
                                                   "N", "Y", "02:30", "4", "master", "Nightly backup", LastRun)
     End Function
 
@@ -25,7 +25,7 @@ Public Class MasterDataSetTests
     <Fact>
     Public Sub AddScheduleTimeRowKeepsAllSixteenValues()
         Dim ds As New masterDataSet()
-        Dim row As masterDataSet.ScheduleTimeRow = AddJob(ds, "JOB1")
+        Dim row As masterDataSet.ScheduleTimeRow = AddJob(ds)
         Assert.Same(row, ds.ScheduleTime(0))
         AssertJob(ds)
     End Sub
@@ -55,7 +55,7 @@ Public Class MasterDataSetTests
         AddHandler ds.ScheduleTime.ScheduleTimeRowChanged, Sub(sender, e) changed.Add(e)
         AddHandler ds.ScheduleTime.ScheduleTimeRowDeleted, Sub(sender, e) deleted.Add(e)
 
-        Dim row As masterDataSet.ScheduleTimeRow = AddJob(ds, "JOB1")
+        Dim row As masterDataSet.ScheduleTimeRow = AddJob(ds)
         row.DBName = "msdb"
         ds.ScheduleTime.RemoveScheduleTimeRow(row)
 
@@ -69,7 +69,7 @@ Public Class MasterDataSetTests
     <Fact>
     Public Sub WriteXmlThenReadXmlGivesBackTheRows()
         Dim ds As New masterDataSet()
-        AddJob(ds, "JOB1")
+        AddJob(ds)
         Dim xml As New StringWriter()
         ds.WriteXml(xml, XmlWriteMode.WriteSchema)
 
@@ -81,7 +81,7 @@ Public Class MasterDataSetTests
     <Fact>
     Public Sub XmlSerializerRoundTripGivesBackTheRows()
         Dim ds As New masterDataSet()
-        AddJob(ds, "JOB1")
+        AddJob(ds)
         Dim serializer As New XmlSerializer(GetType(masterDataSet))
         Dim xml As New StringWriter()
         serializer.Serialize(xml, ds)
@@ -92,7 +92,7 @@ Public Class MasterDataSetTests
     <Fact>
     Public Sub BinaryFormatterRoundTripGivesBackTheRows()
         Dim ds As New masterDataSet()
-        AddJob(ds, "JOB1")
+        AddJob(ds)
         Dim stream As New MemoryStream()
         Dim formatter As New BinaryFormatter()
         formatter.Serialize(stream, ds)
@@ -104,7 +104,7 @@ Public Class MasterDataSetTests
     <Fact>
     Public Sub CloneKeepsTheTypedTableWithoutRows()
         Dim ds As New masterDataSet()
-        AddJob(ds, "JOB1")
+        AddJob(ds)
         Dim copy As masterDataSet = CType(ds.Clone(), masterDataSet)
 
         Assert.Equal(0, copy.ScheduleTime.Count)
