@@ -149,7 +149,7 @@ namespace smartSchedule.ScheduleMethod
 		{
 			SqlCommand  myCommand = new SqlCommand("GetScheduleById", myConn);
 			myCommand.CommandType = CommandType.StoredProcedure;
-			myCommand.Parameters.Add("@ScheduleId", (object)ScheduleId);
+			myCommand.Parameters.Add("@ScheduleId", ScheduleId);
 
 			// An error while running the command is outside the try, so it reaches the caller
 			// instead of returning false.
@@ -219,7 +219,7 @@ namespace smartSchedule.ScheduleMethod
 		{
 			SqlDataAdapter  myCommand = new SqlDataAdapter("GetScheduleByGivenDay", myConn);
 			myCommand.SelectCommand.CommandType = CommandType.StoredProcedure;
-			myCommand.SelectCommand.Parameters.Add("@GivenDay", (object)GivenDay);
+			myCommand.SelectCommand.Parameters.Add("@GivenDay", GivenDay);
 
 			
 			try
@@ -324,13 +324,13 @@ namespace smartSchedule.ScheduleMethod
 			myCommand.CommandType = CommandType.StoredProcedure;
 			// TaskId and Finished are not sent. The stored procedure decides their values for the
 			// new row.
-			myCommand.Parameters.Add("@Title", (object)Title);
-			myCommand.Parameters.Add("@Detail", (object)Detail);
-			myCommand.Parameters.Add("@BeginTime", (object)BeginTime); 
-			myCommand.Parameters.Add("@Type", (object)Type);
-			myCommand.Parameters.Add("@Priority", (object)Priority);
-			myCommand.Parameters.Add("@NeedNotify", (object)NeedNotify);
-			myCommand.Parameters.Add("@NotifyTime", (object)NotifyTime);
+			myCommand.Parameters.Add("@Title", Title);
+			myCommand.Parameters.Add("@Detail", Detail);
+			myCommand.Parameters.Add("@BeginTime", BeginTime); 
+			myCommand.Parameters.Add("@Type", Type);
+			myCommand.Parameters.Add("@Priority", Priority);
+			myCommand.Parameters.Add("@NeedNotify", NeedNotify);
+			myCommand.Parameters.Add("@NotifyTime", NotifyTime);
 
 			try
 			{
